@@ -29,6 +29,27 @@ Public Class cls_PanelModel
         Reciever
     End Enum
     ''' <summary>
+    ''' Builds the model of one input panel: an Emitter stays an emitter and every other type is a
+    ''' receiver, cut into a D by D grid of sub-panels. Index is the panel's place in P.
+    ''' </summary>
+    Public Sub New(ByVal Input As PanelInput, ByVal Index As Integer)
+        X = Input.x.Clone
+        Y = Input.Y.Clone
+        Z = Input.z.Clone
+        Temp = Input.T
+        E = Input.E
+        Trans = Input.Trans
+        Name = Input.Name
+        IsSolid = Input.IsSolid
+        FaceEmitters = Input.FaceEmitter
+        If Input.Type = PanelInput.PanelType.Emitter Then Type = PanelType.Emitter Else Type = PanelType.Reciever
+        D_x = Input.D
+        D_Y = Input.D
+        SetSubPanels()
+        A_data.TotalPanels += SubPanelList.Count
+        If Type = PanelType.Reciever Then Pref = CheckNewPanelName(Name)
+    End Sub
+    ''' <summary>
     ''' Returns the index of CurrentName in P_Ref, and adds the name at the end if it is not there
     ''' yet. P_Ref must already be an array.
     ''' </summary>

@@ -72,8 +72,8 @@ Namespace My
                         Dim iToTest As String = ""
 
                         For iCount = 1 To UBound(aInput)
-                            iToTest = iToTest & "-" & Val(aInput(iCount)) - CDouble(iSaved)
-                            iSaved = Val(aInput(iCount)) - CDouble(iSaved)
+                            iToTest = iToTest & "-" & Val(aInput(iCount)) - CDbl(iSaved)
+                            iSaved = Val(aInput(iCount)) - CDbl(iSaved)
 
                         Next iCount
                         iToTest = Trim(iToTest)
@@ -84,8 +84,8 @@ Namespace My
                         iSaved = aInput(0)
                         iToTest = ""
                         For iCount = 1 To UBound(aInput)
-                            iToTest = iToTest & Chr(Val(aInput(iCount)) - CDouble(iSaved))
-                            iSaved = Val(aInput(iCount)) - CDouble(iSaved)
+                            iToTest = iToTest & Chr(Val(aInput(iCount)) - CDbl(iSaved))
+                            iSaved = Val(aInput(iCount)) - CDbl(iSaved)
                         Next iCount
 
                         If iToTest = strHash And CheckDate(Date.FromBinary(CLng(ExpiryDate)), Date.FromBinary(CLng(LastLaunchDate)), Date.FromBinary(CLng(InstalledDate)), False) Then
