@@ -1,0 +1,38 @@
+' Test helpers: starts the main window once, as the program does, and answers message boxes.
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Friend Module Harness
+    ''' <summary>Texts of the message boxes answered since the last Answer call began.</summary>
+    Public Messages As New List(Of String)
+
+    ''' <summary>Shows the main window once, as frm_Splash does, so its Load handler runs.</summary>
+    Public Function Main() As frm_melnenixMain
+        If Not frm_MELNENIX.Visible Then frm_MELNENIX.Show()
+        Application.DoEvents()
+        Return frm_MELNENIX
+    End Function
+
+    ''' <summary>
+    ''' Runs action; every message box it raises is recorded in Messages and closed with answer.
+    ''' </summary>
+    Public Sub Answer(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK)
+        Messages.Clear()
+        Dim t As New Timer With {.Interval = 20}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If f.GetType.Name = "MessageBoxForm" Then
+                                       Messages.Add(f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
+                                       f.DialogResult = answer
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+    End Sub
+End Module
