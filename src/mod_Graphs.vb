@@ -77,25 +77,23 @@ Module mod_Graphs
         Dim Distance As Single
         Dim Peak As Single
 
-        For x1 = 0 To Dist.Count - 1
+        Dim x1 As Integer = 0
+        Do While x1 <= Dist.Count - 1
             SumQ = 0
             SubPanelCount = 0
             ' Peak starts at 0, so a band holding only negative fluxes reports 0.
             Peak = 0
             ' Each outer pass covers one half-metre band centred on Distance (0, 0.5, 1.0, ...),
-            ' taking sorted entries with m strictly between Distance-0.25 and Distance+0.25. For
-            ' example, 0.6 falls in the band centred on 0.5.
-            Do While Dist(x1).m > Distance - Delta / 2 And _
-                        Dist(x1).m < Distance + Delta / 2
+            ' taking sorted entries with m from Distance-0.25 up to, not including, Distance+0.25.
+            ' For example, 0.6 falls in the band centred on 0.5.
+            Do While x1 <= Dist.Count - 1 AndAlso (Dist(x1).m >= Distance - Delta / 2 And _
+                        Dist(x1).m < Distance + Delta / 2)
 
                 SumQ += Dist(x1).Q
                 If Dist(x1).Q > Peak Then Peak = Dist(x1).Q
 
                 SubPanelCount += 1
                 x1 += 1
-                If x1 > Dist.Count - 1 Then
-                    Exit For
-                End If
             Loop
 
             If SubPanelCount > 0 Then
@@ -113,7 +111,7 @@ Module mod_Graphs
 
             ' Distance moves on by exactly one band per outer pass.
             Distance += Delta
-        Next
+        Loop
 
     End Sub
     Private Function SortByDistance(ByVal A As PlotResults, ByVal B As PlotResults) As Integer

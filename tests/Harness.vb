@@ -1,4 +1,4 @@
-' Test helpers: starts the main window once, as the program does, and answers message boxes.
+' Test helpers: starts the main window once, as the program does, and answers its dialogs.
 Imports System.Reflection
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -16,15 +16,20 @@ Friend Module Harness
 
     ''' <summary>
     ''' Runs action; every message box it raises is recorded in Messages and closed with answer.
+    ''' Any other dialog it shows modally is handed once to dialog.
     ''' </summary>
-    Public Sub Answer(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK)
+    Public Sub Answer(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK, Optional ByVal dialog As Action(Of Form) = Nothing)
         Messages.Clear()
+        Dim handled As New List(Of Form)
         Dim t As New Timer With {.Interval = 20}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                                    If f.GetType.Name = "MessageBoxForm" Then
                                        Messages.Add(f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
                                        f.DialogResult = answer
+                                   ElseIf dialog IsNot Nothing AndAlso f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) Then
+                                       handled.Add(f)
+                                       f.BeginInvoke(Sub() dialog(f))
                                    End If
                                Next
                            End Sub
