@@ -77,7 +77,7 @@ Partial Public Class frm_Shapes
                     If NP.E <> def(2) Then txt = txt & ",Emissivity=" & NP.E
                     If NP.Trans <> def(3) Then txt = txt & ",Trans=" & NP.Trans
                     If NP.D <> def(4) Then txt = txt & ",Divider=" & NP.D
-                    txt = txt & ">" & vbCr
+                    txt = txt & ">" & vbCrLf
                 Next i
             Case SurfaceType.Plume
                 'Flame may be circular or rectangular in shape,
@@ -131,7 +131,7 @@ Partial Public Class frm_Shapes
                     If NP.Trans <> def(3) Then txt = txt & ",Trans=" & NP.Trans
                     If NP.D <> def(4) Then txt = txt & ",Divider=" & NP.D
 
-                    txt = txt & ">" & vbCr
+                    txt = txt & ">" & vbCrLf
                 Next i
             Case SurfaceType.Complex_Wall
                 Dim i As Integer
@@ -163,7 +163,7 @@ Partial Public Class frm_Shapes
                     If NP.Trans <> def(3) Then txt = txt & ",Trans=" & NP.Trans
                     If NP.D <> def(4) Then txt = txt & ",Divider=" & NP.D
                     If NP.r <> def(5) Then txt = txt & ",Reverse=" & NP.r
-                    txt = txt & ">" & vbCr
+                    txt = txt & ">" & vbCrLf
                 Next
 
                 txtComplexWall = ""
@@ -239,7 +239,7 @@ Partial Public Class frm_Shapes
                                 If NP.Trans <> def(3) Then txt = txt & ",Trans=" & NP.Trans
                                 If NP.D <> def(4) Then txt = txt & ",Divider=" & NP.D
                                 If NP.r <> def(5) Then txt = txt & ",Reverse=" & NP.r
-                                txt = txt & ">" & vbCr
+                                txt = txt & ">" & vbCrLf
                             End If
                         End While
                         leggo.Close()
@@ -271,12 +271,12 @@ Partial Public Class frm_Shapes
             b(1) = Strings.Left(b(0), InStr(b(0), "[") - 1)
             b(2) = Strings.Right(b(0), Len(b(0)) - InStr(b(0), "]"))
             frm_MELNENIX.txtInput.SelectedText = b(1) & txtComplexWall & b(2)
-            frm_MELNENIX.txtInput.Text = frm_MELNENIX.txtInput.Text & vbCr & txt & vbCr
+            frm_MELNENIX.txtInput.Text = frm_MELNENIX.txtInput.Text & vbCrLf & txt & vbCrLf
         ElseIf txtComplexWall <> "" Then
             ' The header comes first, then a blank line, then its panels.
-            frm_MELNENIX.txtInput.Text = frm_MELNENIX.txtInput.Text & vbCr & txtComplexWall & vbCr & vbCr & txt & vbCr
+            frm_MELNENIX.txtInput.Text = frm_MELNENIX.txtInput.Text & vbCrLf & txtComplexWall & vbCrLf & vbCrLf & txt & vbCrLf
         Else
-            frm_MELNENIX.txtInput.Text = frm_MELNENIX.txtInput.Text & vbCr & txt & vbCr
+            frm_MELNENIX.txtInput.Text = frm_MELNENIX.txtInput.Text & vbCrLf & txt & vbCrLf
         End If
     End Sub
 #End Region

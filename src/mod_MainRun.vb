@@ -348,8 +348,8 @@ Skip:
         Next R
 
         For I As Integer = 0 To UBound(P_Ref)
-            outText &= "Av. incident rad. on receiver " & P_Ref(I).N & " = " & Format(P_Ref(I).Q / P_Ref(I).A, "0.000") & "kW/m2" & vbCr
-            outText &= "Max. rad. on receiver " & P_Ref(I).N & " = " & Format(P_Ref(I).Max, "0.000") & "kW/m2" & vbCr & vbCr
+            outText &= "Av. incident rad. on receiver " & P_Ref(I).N & " = " & Format(P_Ref(I).Q / P_Ref(I).A, "0.000") & "kW/m2" & vbCrLf
+            outText &= "Max. rad. on receiver " & P_Ref(I).N & " = " & Format(P_Ref(I).Max, "0.000") & "kW/m2" & vbCrLf & vbCrLf
         Next I
         f.txtResults.Text = outText
 
