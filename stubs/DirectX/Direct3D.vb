@@ -107,12 +107,13 @@ Namespace Microsoft.DirectX.Direct3D
             Dim pv As Vector3 = Vector3.Cross(rayDirection, e2)
             Dim det As Single = Vector3.Dot(e1, pv)
             If Math.Abs(det) < 0.0000001 Then Return False
+            Const edge As Single = 0.00001
             Dim tv As Vector3 = Vector3.Subtract(rayPosition, p0)
             Dim u As Single = Vector3.Dot(tv, pv) / det
-            If u < 0 OrElse u > 1 Then Return False
+            If u < -edge OrElse u > 1 + edge Then Return False
             Dim qv As Vector3 = Vector3.Cross(tv, e1)
             Dim v As Single = Vector3.Dot(rayDirection, qv) / det
-            If v < 0 OrElse u + v > 1 Then Return False
+            If v < -edge OrElse u + v > 1 + edge Then Return False
             Dim t As Single = Vector3.Dot(e2, qv) / det
             If t < 0 Then Return False
             intersectInformation.Dist = t
