@@ -238,7 +238,7 @@ FinishOpen:
             strFileName = dlg.FileName
             If Not strFileName Is Nothing Then
 
-                If UCase(Strings.Right(strFileName, 4)) <> ".MELNENIX" Then
+                If UCase(Strings.Right(strFileName, 9)) <> ".MELNENIX" Then
                     strFileName += ".melnenix"
                 End If
 

@@ -1,0 +1,37 @@
+Public Class FileTest
+
+    ''' <summary>Types a path into the file dialog's name box and presses Save or Open.</summary>
+    Friend Shared Sub Choose(ByVal d As Form, ByVal path As String)
+        d.Controls.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+        d.Controls.OfType(Of Button).First(Function(b) b.Text = "Save" Or b.Text = "Open").PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub SaveAsThenOpenBringsBackInputResultsCentroidAndSettings()
+        Dim f As frm_melnenixMain = Main()
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath, "case" & Guid.NewGuid.ToString("N"))
+        f.txtInput.Text = "<Type=Emitter,Geometry=0:0:0*0:1:0*1:1:0*1:0:0>"
+        f.txtResults.Text = "Av. incident rad. on receiver A = 1.000kW/m2"
+        f.txt_X.Text = "1" : f.txt_Y.Text = "2" : f.txt_z.Text = "3"
+        CC.AllData.Separator = 7
+        Answer(Sub() f.mnuSaveAs.PerformClick(), dialog:=Sub(d) Choose(d, path))
+        Assert.True(IO.File.Exists(path & ".melnenix"))
+        Assert.Equal("MELNENIX: " & IO.Path.GetFileName(path), f.Text)
+
+        ' New asks to save unsaved changes, then empties the case and the settings.
+        f.txtInput.Text = "changed"
+        Answer(Sub() f.mnuNew.PerformClick(), DialogResult.No)
+        Assert.Equal({"The current file has not been saved, would you like to save this file?"}, Messages)
+        Assert.Equal("", f.txtInput.Text)
+        Assert.Equal(20, CC.AllData.Separator)
+
+        f.txtInput.Text = "changed"
+        Answer(Sub() f.mnuOpen.PerformClick(), DialogResult.No, Sub(d) Choose(d, path & ".melnenix"))
+        Assert.Equal("<Type=Emitter,Geometry=0:0:0*0:1:0*1:1:0*1:0:0>", f.txtInput.Text)
+        Assert.Equal("Av. incident rad. on receiver A = 1.000kW/m2", f.txtResults.Text)
+        Assert.Equal({"1", "2", "3"}, {f.txt_X.Text, f.txt_Y.Text, f.txt_z.Text})
+        Assert.Equal(7, CC.AllData.Separator)
+        CC.AllData.Separator = 20
+        IO.File.Delete(path & ".melnenix")
+    End Sub
+End Class
