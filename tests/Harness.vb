@@ -16,11 +16,12 @@ Friend Module Harness
 
     ''' <summary>
     ''' Runs action; every message box it raises is recorded in Messages and closed with answer.
-    ''' Any other dialog it shows modally is handed once to dialog.
+    ''' Any other dialog it shows modally is handed once to dialog; what that throws is thrown here.
     ''' </summary>
     Public Sub Answer(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK, Optional ByVal dialog As Action(Of Form) = Nothing)
         Messages.Clear()
         Dim handled As New List(Of Form)
+        Dim failure As Exception = Nothing
         Dim t As New Timer With {.Interval = 20}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
@@ -29,7 +30,14 @@ Friend Module Harness
                                        f.DialogResult = answer
                                    ElseIf dialog IsNot Nothing AndAlso f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) Then
                                        handled.Add(f)
-                                       f.BeginInvoke(Sub() dialog(f))
+                                       f.BeginInvoke(Sub()
+                                                         Try
+                                                             dialog(f)
+                                                         Catch ex As Exception
+                                                             failure = ex
+                                                             f.Close()
+                                                         End Try
+                                                     End Sub)
                                    End If
                                Next
                            End Sub
@@ -39,5 +47,6 @@ Friend Module Harness
         Finally
             t.Dispose()
         End Try
+        If failure IsNot Nothing Then Throw failure
     End Sub
 End Module
