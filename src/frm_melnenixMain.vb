@@ -630,7 +630,7 @@ FinishOpen:
         Try
             Dim r As New Random
             Dim fileName As String
-            fileName = My.Computer.FileSystem.SpecialDirectories.Temp & "\DirectXImage_" & r.Next & ".png"
+            fileName = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "DirectXImage_" & r.Next & ".png")
             SurfaceLoader.Save(fileName, ImageFileFormat.Png, Device.GetBackBuffer(0, 0, Direct3D.BackBufferType.Mono))
             Clipboard.SetImage(Image.FromFile(fileName))
         Catch ex As Exception

@@ -83,4 +83,25 @@ Public Class ShapesTest
         Assert.Equal({"Emissivity can not be greater than 1"}, Messages)
         Assert.Equal("", frm_MELNENIX.txtInput.Text)
     End Sub
+
+    <Fact>
+    Public Sub ComplexWallPointsAreAddedAndDeletedFromTheMenuAndTheGrid()
+        Dim points As String() = Nothing
+        Insert(3, Sub(s)
+                      Dim t As New DataTable
+                      t.Columns.Add("x", GetType(Single))
+                      t.Columns.Add("y", GetType(Single))
+                      t.Rows.Add(0, 0) : t.Rows.Add(4, 2)
+                      s.dataPoints.DataSource = t
+                      s.NodeIndex = 2
+                      s.AddPointBefore(Nothing, Nothing)
+                      s.NodeIndex = 1
+                      s.DeletePoint(Nothing, Nothing)
+                      s.dataPoints.CurrentCell = s.dataPoints.Rows(1).Cells(0)
+                      s.cmd_add.PerformClick()
+                      points = t.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & ":" & r(1).ToString).ToArray
+                      s.cmdCancel.PerformClick()
+                  End Sub)
+        Assert.Equal({"2:1", ":", "4:2"}, points)
+    End Sub
 End Class
