@@ -140,12 +140,13 @@ Namespace Microsoft.DirectX.Direct3D
         Public Enabled As Boolean
     End Class
 
-    Public Class LightsCollection
-        Private ReadOnly items As New Dictionary(Of Integer, Light)
+    ' Lights(index) and TextureState(index): each index keeps its own state object.
+    Public Class StateCollection(Of T As New)
+        Private ReadOnly items As New Dictionary(Of Integer, T)
 
-        Default Public ReadOnly Property Item(ByVal index As Integer) As Light
+        Default Public ReadOnly Property Item(ByVal index As Integer) As T
             Get
-                If Not items.ContainsKey(index) Then items(index) = New Light
+                If Not items.ContainsKey(index) Then items(index) = New T
                 Return items(index)
             End Get
         End Property
@@ -175,14 +176,7 @@ Namespace Microsoft.DirectX.Direct3D
     End Class
 
     Public Class TextureStateManagerCollection
-        Private ReadOnly items As New Dictionary(Of Integer, TextureStateManager)
-
-        Public ReadOnly Property TextureState(ByVal index As Integer) As TextureStateManager
-            Get
-                If Not items.ContainsKey(index) Then items(index) = New TextureStateManager
-                Return items(index)
-            End Get
-        End Property
+        Public ReadOnly TextureState As New StateCollection(Of TextureStateManager)
     End Class
 
     Public Class Surface
@@ -210,7 +204,7 @@ Namespace Microsoft.DirectX.Direct3D
         Private ReadOnly target As Control
         Friend ReadOnly BackBuffer As Bitmap
         Public ReadOnly RenderState As New RenderStateManager
-        Public ReadOnly Lights As New LightsCollection
+        Public ReadOnly Lights As New StateCollection(Of Light)
         Public ReadOnly Transform As New Transforms
         Public ReadOnly TextureState As New TextureStateManagerCollection
         Public Material As Material

@@ -64,21 +64,22 @@ Namespace Microsoft.Office.Interop.Owc11
         End Sub
     End Class
 
-    Public Class ChSeriesCollection
-        Private ReadOnly items As New List(Of ChSeries)
+    ' The charts and the series of a chart: Add appends one, Item reads one by index.
+    Public Class ChCollection(Of T As New)
+        Private ReadOnly items As New List(Of T)
 
-        Public Function Add() As ChSeries
-            items.Add(New ChSeries)
+        Public Function Add() As T
+            items.Add(New T)
             Return items(items.Count - 1)
         End Function
 
-        Default Public ReadOnly Property Item(ByVal index As Integer) As ChSeries
+        Default Public ReadOnly Property Item(ByVal index As Integer) As T
             Get
                 Return items(index)
             End Get
         End Property
 
-        Friend ReadOnly Property All As List(Of ChSeries)
+        Friend ReadOnly Property All As List(Of T)
             Get
                 Return items
             End Get
@@ -87,34 +88,13 @@ Namespace Microsoft.Office.Interop.Owc11
 
     Public Class ChChart
         Private ReadOnly axisList As New Dictionary(Of Integer, ChAxis)
-        Public ReadOnly Property SeriesCollection As New ChSeriesCollection
+        Public ReadOnly Property SeriesCollection As New ChCollection(Of ChSeries)
         Public Property HasLegend As Boolean
 
         Public ReadOnly Property Axes(ByVal position As Integer) As ChAxis
             Get
                 If Not axisList.ContainsKey(position) Then axisList(position) = New ChAxis
                 Return axisList(position)
-            End Get
-        End Property
-    End Class
-
-    Public Class ChCharts
-        Private ReadOnly items As New List(Of ChChart)
-
-        Public Function Add() As ChChart
-            items.Add(New ChChart)
-            Return items(items.Count - 1)
-        End Function
-
-        Default Public ReadOnly Property Item(ByVal index As Integer) As ChChart
-            Get
-                Return items(index)
-            End Get
-        End Property
-
-        Friend ReadOnly Property All As List(Of ChChart)
-            Get
-                Return items
             End Get
         End Property
     End Class
@@ -127,7 +107,7 @@ Namespace AxMicrosoft.Office.Interop.Owc11
         Inherits Control
         Implements ISupportInitialize
 
-        Private chartList As New Global.Microsoft.Office.Interop.Owc11.ChCharts
+        Private chartList As New Global.Microsoft.Office.Interop.Owc11.ChCollection(Of Global.Microsoft.Office.Interop.Owc11.ChChart)
         Public Property OcxState As AxHost.State
         Public Property DataSource As Object
 
@@ -136,7 +116,7 @@ Namespace AxMicrosoft.Office.Interop.Owc11
             BackColor = Color.White
         End Sub
 
-        Public ReadOnly Property Charts As Global.Microsoft.Office.Interop.Owc11.ChCharts
+        Public ReadOnly Property Charts As Global.Microsoft.Office.Interop.Owc11.ChCollection(Of Global.Microsoft.Office.Interop.Owc11.ChChart)
             Get
                 Invalidate()
                 Return chartList
@@ -150,7 +130,7 @@ Namespace AxMicrosoft.Office.Interop.Owc11
         End Property
 
         Public Sub Clear()
-            chartList = New Global.Microsoft.Office.Interop.Owc11.ChCharts
+            chartList = New Global.Microsoft.Office.Interop.Owc11.ChCollection(Of Global.Microsoft.Office.Interop.Owc11.ChChart)
             Invalidate()
         End Sub
 
