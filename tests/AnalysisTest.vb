@@ -20,4 +20,15 @@ Public Class AnalysisTest
         Dim aside As String = RunTest.RunCase(Emitter, Receiver, "<Type=Receiver,Geometry=5:-1:5*8:-1:5*8:2:5*5:2:5,Divider=1,Name=Block,IsSolid=True>")
         Assert.True(RunTest.Average(aside, "WALL") > 0.1)
     End Sub
+
+    <Fact>
+    Public Sub TransmissivityLowersTheFluxAndAReceiverFacingAllEmittersTakesItFromBehind()
+        Dim plain As Double = RunTest.Average(RunTest.RunCase(Emitter, Receiver), "WALL")
+        CC.AllData.IncludeTrans = True
+        Dim withTrans As Double = RunTest.Average(RunTest.RunCase(Emitter, Receiver), "WALL")
+        CC.AllData.IncludeTrans = False
+        Assert.InRange(withTrans / plain, 0.86, 0.88)
+        Dim behind As String = RunTest.RunCase(Emitter, "<Type=Receiver,Geometry=0:0:10*1:0:10*1:1:10*0:1:10,Divider=4,Name=Wall,Reverse=T,FaceEmitter=True>")
+        Assert.InRange(RunTest.Average(behind, "WALL"), plain * 0.95, plain * 1.05)
+    End Sub
 End Class
