@@ -9,7 +9,14 @@ Friend Module Harness
 
     ''' <summary>Shows the main window once, as frm_Splash does, so its Load handler runs.</summary>
     Public Function Main() As frm_melnenixMain
-        If Not frm_MELNENIX.Visible Then frm_MELNENIX.Show()
+        If Not frm_MELNENIX.Visible Then
+            frm_MELNENIX.Show()
+            ' Lets the new window settle, so no late resize re-renders it in a later test.
+            Dim settle As Date = Now.AddSeconds(0.5)
+            Do While Now < settle
+                Application.DoEvents()
+            Loop
+        End If
         Application.DoEvents()
         Return frm_MELNENIX
     End Function

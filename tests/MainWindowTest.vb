@@ -21,7 +21,11 @@ Public Class MainWindowTest
         Using s As New IO.FileStream(path, IO.FileMode.Create)
             Call New BinaryFormatter().Serialize(s, data)
         End Using
-        Dim opened As New frm_melnenixMain(path)
+        ' As at start, no panels are loaded when the window that opens the file is made.
+        ResetVaribles()
+        Dim opened As frm_melnenixMain = Nothing
+        Answer(Sub() opened = New frm_melnenixMain(path))
+        Assert.Empty(Messages)
         Assert.Equal(data.AllData.InputText, opened.txtInput.Text)
         IO.File.Delete(path)
         CC.AllData = New Save_2.Data
