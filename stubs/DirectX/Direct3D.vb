@@ -83,7 +83,6 @@ Namespace Microsoft.DirectX.Direct3D
         End Structure
 
         Public Structure PositionOnly
-            Public Const Format As VertexFormats = VertexFormats.Position
             Public X, Y, Z As Single
 
             Public Sub New(ByVal xvalue As Single, ByVal yvalue As Single, ByVal zvalue As Single)
@@ -188,11 +187,6 @@ Namespace Microsoft.DirectX.Direct3D
     End Class
 
     Public Class Texture
-        Public ReadOnly Image As Bitmap
-
-        Public Sub New(ByVal picture As Bitmap)
-            Image = picture
-        End Sub
     End Class
 
     Public Class Sprite
@@ -314,7 +308,10 @@ Namespace Microsoft.DirectX.Direct3D
 
     Public Class TextureLoader
         Public Shared Function FromFile(ByVal device As Device, ByVal srcFile As String) As Texture
-            Return New Texture(New Bitmap(srcFile))
+            ' Loads the picture, so a missing or bad file throws as it would for a real texture.
+            Using picture As New Bitmap(srcFile)
+                Return New Texture
+            End Using
         End Function
     End Class
 
