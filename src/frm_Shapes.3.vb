@@ -144,8 +144,8 @@ Partial Public Class frm_Shapes
                 NewPanel.r = chkReverse3.Checked
         End Select
         LoadSurface(NewPanel)
-        ' Hidden rather than closed, so the same form instance can be shown again.
-        Me.Hide()
+        ' Ends the modal dialog without closing it, so the same form instance can be shown again.
+        Me.DialogResult = DialogResult.OK
     End Sub
 #End Region
 
@@ -218,17 +218,17 @@ Partial Public Class frm_Shapes
                 If Strings.Left(aCntrl.Name, 3) = "txt" Then
                     aCntrl.Text = 0
                 End If
-                If Strings.Left(aCntrl.Name, 7) = "txtName" Then
+                If Strings.Left(aCntrl.Name, 7) = "txtName" Or aCntrl.Name = "txtCW_Name" Then
                     aCntrl.Text = ""
                 End If
                 ' The "txtT" prefix matches the temperature fields.
-                If Strings.Left(aCntrl.Name, 4) = "txtT" Then
+                If Strings.Left(aCntrl.Name, 4) = "txtT" Or aCntrl.Name = "txtCW_Temp" Then
                     aCntrl.Text = CC.AllData.Temp
                 End If
-                If Strings.Left(aCntrl.Name, 4) = "txtE" Then
+                If Strings.Left(aCntrl.Name, 4) = "txtE" Or aCntrl.Name = "txtCW_E" Then
                     aCntrl.Text = CC.AllData.E
                 End If
-                If Strings.Left(aCntrl.Name, 4) = "txtD" Then
+                If Strings.Left(aCntrl.Name, 4) = "txtD" Or aCntrl.Name = "txtCW_D" Then
                     aCntrl.Text = CC.AllData.D
                 End If
                 If Strings.Left(aCntrl.Name, 6) = "txtDia" Then

@@ -20,6 +20,8 @@ Public Class ShapesTest
     <Fact>
     Public Sub InsertWritesTheLinesOfEachTabAndEditReplacesTheLine()
         Main().txtInput.Text = ""
+        ' As at start, when no earlier Cancel has left a result on the dialog.
+        frm_Shape.DialogResult = DialogResult.None
         Insert(0, Sub(s)
                       s.cmdRestore.PerformClick()
                       s.txtP2_Y.Text = 1 : s.txtP3_X.Text = 1 : s.txtP3_Y.Text = 1 : s.txtP4_X.Text = 1
@@ -27,6 +29,7 @@ Public Class ShapesTest
                       s.RadRec.Checked = True
                   End Sub)
         Assert.Equal({"<Type=Receiver,Geometry=0:0:0*0:1:0*1:1:0*1:0:0,Name=W1>"}, Lines("<Type=Receiver"))
+        Assert.True(frm_MELNENIX.Enabled)
 
         Insert(1, Sub(s)
                       s.txtNumPanes.Text = 8 : s.txtDia.Text = 2 : s.txtZTop.Text = 3
@@ -38,7 +41,10 @@ Public Class ShapesTest
                   End Sub)
         Assert.Equal(12, Lines("<Type=Emitter").Length)
 
+        Dim defaults As String() = Nothing
         Insert(3, Sub(s)
+                      s.cmdRestore.PerformClick()
+                      defaults = {s.txtCW_Temp.Text, s.txtCW_E.Text, s.txtCW_D.Text, s.txtCW_Name.Text}
                       Dim t As New DataTable
                       t.Columns.Add("x", GetType(Single))
                       t.Columns.Add("y", GetType(Single))
@@ -48,6 +54,7 @@ Public Class ShapesTest
                       s.rad_CW_Emitter.Checked = True
                       s.txtCW_Name.Text = "CW" : s.txtCW_Temp.Text = 800 : s.txtCW_E.Text = 1 : s.txtCW_D.Text = 4
                   End Sub)
+        Assert.Equal({CStr(CC.AllData.Temp), CStr(CC.AllData.E), CStr(CC.AllData.D), ""}, defaults)
         Dim header As String = Lines("[Type = Complex Wall").Single
         Assert.Contains("Wall = 0*0:2*0:2*3, Z1 = 0, Z2 = 3", header)
         Assert.Equal(14, Lines("<Type=Emitter").Length)
