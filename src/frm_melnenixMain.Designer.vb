@@ -300,6 +300,7 @@ Partial Class frm_melnenixMain
         'txtRad
         '
         Me.txtRad.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.txtRad.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtRad.Location = New System.Drawing.Point(149, 230)
         Me.txtRad.Mask = "00000.00 kW/m2"
         Me.txtRad.Name = "txtRad"
@@ -312,6 +313,7 @@ Partial Class frm_melnenixMain
         'txtTemp
         '
         Me.txtTemp.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.txtTemp.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtTemp.Location = New System.Drawing.Point(6, 230)
         Me.txtTemp.Mask = "00000.00 K"
         Me.txtTemp.Name = "txtTemp"
