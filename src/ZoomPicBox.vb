@@ -39,6 +39,7 @@ Public Class ZoomPicBox
     Private Sub UpdateScaleFactor()
         If aImage Is Nothing Then
             AutoScrollMargin = Size
+            AutoScrollMinSize = Size.Empty
         Else
             ' The scroll area matches the scaled image, rounded to whole pixels. 101 px at zoom
             ' 1.5 gives 152.

@@ -47,8 +47,8 @@ Public Class frm_Run
         Dim RAM_Re As Single
         Dim RAM_PerCent As Single
         ' Bytes are rounded to one decimal: 2.46 becomes Int(24.6 + 0.5) / 10 = 2.5.
-        RAM_Av = (Int(My.Computer.Info.TotalPhysicalMemory / 1044032 * 10 + 0.5) / 10)
-        RAM_Re = (Int(My.Computer.Info.AvailablePhysicalMemory / 1044032 * 10 + 0.5) / 10)
+        RAM_Av = (Int(My.Computer.Info.TotalPhysicalMemory / 1048576 * 10 + 0.5) / 10)
+        RAM_Re = (Int(My.Computer.Info.AvailablePhysicalMemory / 1048576 * 10 + 0.5) / 10)
         ' The percentage is truncated, not rounded: 1.2 / 4.0 gives 30.
         RAM_PerCent = Int(RAM_Re / RAM_Av * 100)
 

@@ -174,14 +174,14 @@ Partial Public Class frm_Shapes
 
                 ' Text is compared to a number by implicit conversion. This is only valid because
                 ' IsNumeric passed above.
-                If Strings.Left(aText.Name, 4) = "txtE" And aText.Text > 1 Then
+                If (Strings.Left(aText.Name, 4) = "txtE" Or aText.Name = "txtCW_E") And aText.Text > 1 Then
                     MsgBox("Emissivity can not be greater than 1", MsgBoxStyle.Exclamation)
                     Exit Function
                 End If
 
                 ' "txtD" would also match the diameter fields, so "txtDia" is excluded here and
                 ' checked separately.
-                If Strings.Left(aText.Name, 4) = "txtD" And Not Strings.Left(aText.Name, 6) = "txtDia" And aText.Text < 1 Then
+                If (Strings.Left(aText.Name, 4) = "txtD" And Not Strings.Left(aText.Name, 6) = "txtDia" Or aText.Name = "txtCW_D") And aText.Text < 1 Then
                     MsgBox("At least one divider is required", MsgBoxStyle.Exclamation)
                     Exit Function
                 End If
@@ -267,7 +267,7 @@ Partial Public Class frm_Shapes
     Public Sub frm_Shapes_Load()
         For Each aTab As TabPage In tabShape.TabPages
             ' Opens on the tab whose caption matches the surface type picked on the main form.
-            If aTab.Text = mod_Varibles.frm_MELNENIX.cmbInput.SelectedText Then
+            If aTab.Text = mod_Varibles.frm_MELNENIX.cmbInput.Text Then
                 tabShape.SelectedTab = aTab
             End If
             For Each aCntrl As Control In aTab.Controls

@@ -307,13 +307,14 @@ Partial Public Class frm_Shapes
             Try
                 'Checks for an empty string(no dir selected) - then sets image object to new file 
                 If txtFilePath <> "" Then
-                    myComboBox.Items(0) = txtFilePath ' Changes the first item's value in the combobox to the current filepath string
-                    ' A file that is not an image throws here. The empty catch keeps the previous
-                    ' AreaImage, but item 0 already shows the new path.
+                    ' A file that is not an image throws here, before item 0 takes its path, so the
+                    ' previous AreaImage and path stay and the error is shown.
                     AreaImage = Image.FromFile(txtFilePath) ' loads the selected file as the area image
+                    myComboBox.Items(0) = txtFilePath ' Changes the first item's value in the combobox to the current filepath string
                     Me.aZoomPicBox.Image = Nothing
                 End If
             Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
             ' Selecting item 0 raises this handler again. It only reopens the dialog if item 0
             ' reads "(Browse)".

@@ -59,7 +59,9 @@ Partial Public Class frm_Shapes
                     aZoomPicBox.Image = AreaImage
                 End If
             Else
-                aZoomPicBox.CreateGraphics.Clear(Color.White)
+                Using aGraphics As Graphics = aZoomPicBox.CreateGraphics
+                    aGraphics.Clear(Color.White)
+                End Using
             End If
 
             'Try to draw your stuff
@@ -119,6 +121,8 @@ Partial Public Class frm_Shapes
             g.Dispose()
             LinesPen.Dispose()
             NodesPen.Dispose()
+            RectanglePen.Dispose()
+            MissCorrectNodesPen.Dispose()
         Catch ex As Exception
 
         End Try
@@ -144,19 +148,19 @@ Partial Public Class frm_Shapes
             ' before the selected row. Example: (0,0) then (4,2) gives (2,1).
             Select Case TotalRows
                 Case 0
-                    Dim FirstRow As DataRow = data.Rows(0)
+                    Dim FirstRow As DataRow = data.Rows(NodeRow(1))
                     Dim LastRow As DataRow = data.Rows(data.Rows.Count - 1)
                     For colID As Integer = 0 To 1
-                        NewRow(colID) = Format(FirstRow(colID) + ((LastRow(colID) - FirstRow(colID)) / 2), "#.##")
+                        NewRow(colID) = Format(FirstRow(colID) + ((LastRow(colID) - FirstRow(colID)) / 2), "0.##")
                     Next
                 Case Else
-                    Dim CurrentRow As DataRow = data.Rows(TotalRows - 1)
-                    Dim NextRow As DataRow = data.Rows(TotalRows)
+                    Dim CurrentRow As DataRow = data.Rows(NodeRow(TotalRows))
+                    Dim NextRow As DataRow = data.Rows(NodeRow(NodeIndex))
                     For colID As Integer = 0 To 1
-                        NewRow(colID) = Format(CurrentRow(colID) + ((NextRow(colID) - CurrentRow(colID)) / 2), "#.##")
+                        NewRow(colID) = Format(CurrentRow(colID) + ((NextRow(colID) - CurrentRow(colID)) / 2), "0.##")
                     Next
             End Select
-            data.Rows.InsertAt(NewRow, TotalRows)
+            data.Rows.InsertAt(NewRow, NodeRow(NodeIndex))
             rows = Nothing
 
             DrawPolygon()
@@ -167,9 +171,8 @@ Partial Public Class frm_Shapes
 
     Public Sub DeletePoint(sender As Object, e As System.EventArgs)
         Dim data As DataTable = CType(dataPoints.DataSource, DataTable)
-        Dim TotalRows As Integer = NodeIndex - 1
-        ' Removes the grid row at the selected node's position.
-        data.Rows.RemoveAt(TotalRows)
+        ' Removes the grid row of the selected node.
+        data.Rows.RemoveAt(NodeRow(NodeIndex))
         DrawPolygon()
     End Sub
 
@@ -223,12 +226,12 @@ Partial Public Class frm_Shapes
                 Dim PicelDist As Single = CType(Math.Pow((Pt(1).X - Pt(0).X) ^ 2 + (Pt(1).Y - Pt(0).Y) ^ 2, 0.5), Single)
                 Dim InputDist As String
                 InputDist = InputBox("Enter the distance between the two points (m)", "Scale calculator", "", -1, -1)
-                If IsNumeric(InputDist) Then
+                If IsNumeric(InputDist) AndAlso CType(InputDist, Double) <> 0 Then
                     ' The click points are screen pixels, so dividing by zoom gives image pixels.
                     ' Example: 300 px at zoom 2 over 5 m gives 30 pix/m.
                     PixelsPerm = CType(PicelDist / (CType(InputDist, Double) * aZoomPicBox.zoom), Single)
                 Else
-                    ' Any non-numeric entry falls back to 100 pix/m.
+                    ' Any non-numeric or zero entry falls back to 100 pix/m.
                     PixelsPerm = 100
                 End If
                 labScale.Text = "Scale (pix/m): " & Format(PixelsPerm, "0.##pix/m")
@@ -308,8 +311,8 @@ Partial Public Class frm_Shapes
                 If val1 = "" Then val1 = 0
                 Dim val2 As String = Format(y, "#.##")
                 If val2 = "" Then val2 = 0
-                dataPoints.Rows(NodeIndex - 1).Cells(0).Value = val1
-                dataPoints.Rows(NodeIndex - 1).Cells(1).Value = val2
+                dataPoints.Rows(NodeRow(NodeIndex)).Cells(0).Value = val1
+                dataPoints.Rows(NodeRow(NodeIndex)).Cells(1).Value = val2
             End If
         Catch ex As Exception
 
@@ -365,6 +368,19 @@ Partial Public Class frm_Shapes
             End If
         Next
     End Sub
+
+    ''' <summary>
+    ''' The grid row of the aNode-th node, counted as NodeIndex counts, so blank or non-numeric rows
+    ''' above it are skipped.
+    ''' </summary>
+    Private Function NodeRow(ByVal aNode As Integer) As Integer
+        Dim PrevVrtType As Integer = 0
+        For Each aRow As DataGridViewRow In dataPoints.Rows
+            If IsNumeric(aRow.Cells(0).Value) AndAlso IsNumeric(aRow.Cells(1).Value) Then PrevVrtType += 1
+            If PrevVrtType = aNode Then Return aRow.Index
+        Next
+        Return aNode - 1
+    End Function
 
     Private Sub tabShape_TabIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabShape.SelectedIndexChanged
 

@@ -173,7 +173,7 @@ Partial Class frm_melnenixMain
         'mnuExit
         '
         Me.mnuExit.Index = 6
-        Me.mnuExit.Shortcut = System.Windows.Forms.Shortcut.CtrlX
+        Me.mnuExit.Shortcut = System.Windows.Forms.Shortcut.AltF4
         Me.mnuExit.Text = "E&xit"
         '
         'MenuItem2

@@ -69,6 +69,7 @@ Public Class frm_melnenixMain
 
     Private Sub mnuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpen.Click
 
+        Dim OldFileName As String = strFileName
         Try
 
             If cmdLine <> "" Then
@@ -92,7 +93,8 @@ Public Class frm_melnenixMain
                 If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
                     strFileName = dlg.FileName
                 Else
-                    GoTo FinishOpen
+                    ' Nothing was opened, so the current case and its unsaved changes stay.
+                    Exit Sub
                 End If
             End If
 
@@ -102,6 +104,7 @@ Public Class frm_melnenixMain
 
                 Dim fls As New FileStream(strFileName, FileMode.Open)
                 Dim bf As New BinaryFormatter
+                bf.Binder = New SaveFileBinder
                 Dim CCNew As Object
 
                 Try ' deserialize
@@ -142,7 +145,12 @@ Public Class frm_melnenixMain
                     End Select
 
                 Catch e1 As Exception
-
+                    ' The file is not taken as the current one, later edits are recorded again
+                    ' and the error is reported below.
+                    strFileName = OldFileName
+                    FileLoading = False
+                    fls.Close()
+                    Throw
                 End Try
                 fls.Close()
             End If
@@ -168,7 +176,7 @@ FinishOpen:
 
         If Not strFileName Is Nothing Then
             Dim bf As New BinaryFormatter
-            Dim fls As New FileStream(strFileName, FileMode.OpenOrCreate)
+            Dim fls As New FileStream(strFileName, FileMode.Create)
 
             bf.Serialize(fls, CC)
             fls.Close()
@@ -243,7 +251,7 @@ FinishOpen:
                 End If
 
                 Dim bf As New BinaryFormatter
-                Dim fls As New FileStream(strFileName, FileMode.OpenOrCreate)
+                Dim fls As New FileStream(strFileName, FileMode.Create)
 
                 bf.Serialize(fls, CC)
                 fls.Close()
@@ -276,6 +284,7 @@ FinishOpen:
                     Exit Sub
 
                 Case MsgBoxResult.Yes
+                    SaveCancelled = False
                     mnuSave_Click(d, e)
                     If SaveCancelled = True Then
                         FileChange = True
@@ -301,11 +310,9 @@ FinishOpen:
         End
     End Sub
 
-    Private Sub MELNENIX_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
+    Private Sub MELNENIX_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
-        Dim c As Char = e.KeyChar
-        Dim s As String = c.ToString
-        Select Case s
+        Select Case e.KeyCode
             Case Keys.Left
                 SpinX += SpinRad
             Case Keys.Right
@@ -323,14 +330,14 @@ FinishOpen:
             Case Keys.A
                 UpDown += 0.05
             Case Keys.Add
-                If sender.Modifiers.ShiftKey = Keys.Shift Then
+                If e.Shift Then
                     Zoom -= (CameraDist / 100)
 
                 Else
                     Zoom -= (CameraDist / 100) * 5
                 End If
             Case Keys.Delete
-                If sender.Modifiers.Shift = Keys.Shift Then
+                If e.Shift Then
                     Zoom += (CameraDist / 100)
                 Else
                     Zoom += (CameraDist / 100) * 5
@@ -632,7 +639,11 @@ FinishOpen:
             Dim fileName As String
             fileName = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "DirectXImage_" & r.Next & ".png")
             SurfaceLoader.Save(fileName, ImageFileFormat.Png, Device.GetBackBuffer(0, 0, Direct3D.BackBufferType.Mono))
-            Clipboard.SetImage(Image.FromFile(fileName))
+            ' The clipboard gets a copy, so the file is released and can be deleted.
+            Using img As Image = Image.FromFile(fileName)
+                Clipboard.SetImage(New Bitmap(img))
+            End Using
+            IO.File.Delete(fileName)
         Catch ex As Exception
 
         End Try
@@ -837,4 +848,20 @@ FinishOpen:
     Private Sub cmd_Plot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Plot.Click
         Call PlotData(dataViewResults, ChartMELNENIXResults, txt_X.Text, txt_Y.Text, txt_z.Text)
     End Sub
+    ''' <summary>
+    ''' Lets the file reader build only this program's own classes and the plain values they hold,
+    ''' so a file from elsewhere can make no other type while it is read.
+    ''' </summary>
+    Private Class SaveFileBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            Dim aType As Type = GetType(Save_2).Assembly.GetType(typeName)
+            If aType Is Nothing Then aType = Type.GetType(typeName)
+            Dim anElement As Type = aType
+            If anElement IsNot Nothing AndAlso anElement.IsArray Then anElement = anElement.GetElementType
+            If anElement IsNot Nothing AndAlso (anElement.Assembly Is GetType(Save_2).Assembly Or anElement.IsPrimitive Or anElement Is GetType(String)) Then Return aType
+            Throw New System.Runtime.Serialization.SerializationException("Not a MELNENIX file: " & typeName)
+        End Function
+    End Class
 End Class

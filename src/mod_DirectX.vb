@@ -203,6 +203,7 @@ Module mod_DirectX
             Device.RenderState.Lighting = True
 
             ' A unit cube that DrawAxis scales and moves into place for every grid line.
+            If Axis IsNot Nothing Then Axis.Dispose()
             Axis = Mesh.Box(Device, 1, 1, 1)
 
             ' This scans SolidVerts, so it must run after OnCreateDevice has filled them.
@@ -245,6 +246,7 @@ Module mod_DirectX
                 ' 10 units.
                 Dim ImageWidth As Single = image.Width / PanelImage.ComplexWall.Scale
                 Dim ImageHeight As Single = image.Height / PanelImage.ComplexWall.Scale
+                image.Dispose()
 
                 Dim PanelZ As Single = PanelImage.Z(1) * -1
                 Dim PanelX As Single = ((PanelImage.ComplexWall.OffsetX) * -1) / PanelImage.ComplexWall.Scale
@@ -364,12 +366,12 @@ Module mod_DirectX
                         'add to the verticies array
                         RadVertsAll(LocVbuff + 0) = RadVertsAll(LocVbuff - 3)
                         ' QPanelBuff keeps one entry per vertex slot, so a copied vertex also adds
-                        ' a Q entry, here the Q of the cell's first vertex.
+                        ' a Q entry, the Q of the vertex it copies (corner 0 here, corner 2 below).
                         QPanelBuff(Vbuff) = QPanelBuff(Vbuff - 3)
                         Vbuff = Vbuff + 1
                         RadVertsAll(LocVbuff + 1) = CreateVertex(SubPanel.X(3), SubPanel.Y(3), SubPanel.Z(3), Qnear(0), Qnear(5), Qnear(4), Qnear(3))
                         RadVertsAll(LocVbuff + 2) = RadVertsAll(LocVbuff - 1)
-                        QPanelBuff(Vbuff) = QPanelBuff(Vbuff - 1)
+                        QPanelBuff(Vbuff) = QPanelBuff(Vbuff - 3)
                         Vbuff = Vbuff + 1
                         LocVbuff = LocVbuff + 3
                         SubPanel = Nothing
@@ -907,24 +909,24 @@ Module mod_DirectX
         TranZLoc.Y = -(panMin(1) + ((panMax(1) - panMin(1)) / 2))
         TranZLoc.Z = -(panMin(2) + ((panMax(2) - panMin(2)) / 2))
 
-        If Abs(panMin(0)) >= (Abs(panMin(1)) Or Abs(panMin(2))) Then
+        If Abs(panMin(0)) >= Abs(panMin(1)) And Abs(panMin(0)) >= Abs(panMin(2)) Then
             ' (|x| ^ 0.9) * 1.8: for x = 10 this is about 7.94 * 1.8 = 14.3.
             TransMaxX = CSng((Abs(panMin(0)) ^ 0.9) * 1.8)
         End If
-        If Abs(panMin(1)) >= (Abs(panMin(2)) Or Abs(panMin(0))) Then
+        If Abs(panMin(1)) >= Abs(panMin(2)) And Abs(panMin(1)) >= Abs(panMin(0)) Then
             TransMaxX = CSng((Abs(panMin(1)) ^ 0.9) * 1.8)
         End If
-        If Abs(panMin(2)) >= (Abs(panMin(1)) Or Abs(panMin(0))) Then
+        If Abs(panMin(2)) >= Abs(panMin(1)) And Abs(panMin(2)) >= Abs(panMin(0)) Then
             TransMaxX = CSng((Abs(panMin(2)) ^ 0.9) * 1.8)
         End If
 
-        If Abs(panMax(0)) >= (Abs(panMax(1)) Or Abs(panMax(2))) Then
+        If Abs(panMax(0)) >= Abs(panMax(1)) And Abs(panMax(0)) >= Abs(panMax(2)) Then
             TransMaxZ = CSng((Abs(panMax(0)) ^ 0.9) * 1.8)
         End If
-        If Abs(panMax(1)) >= (Abs(panMax(2)) Or Abs(panMax(0))) Then
+        If Abs(panMax(1)) >= Abs(panMax(2)) And Abs(panMax(1)) >= Abs(panMax(0)) Then
             TransMaxZ = CSng((Abs(panMax(1)) ^ 0.9) * 1.8)
         End If
-        If Abs(panMax(2)) >= (Abs(panMax(1)) Or Abs(panMax(0))) Then
+        If Abs(panMax(2)) >= Abs(panMax(1)) And Abs(panMax(2)) >= Abs(panMax(0)) Then
             TransMaxZ = CSng((Abs(panMax(2)) ^ 0.9) * 1.8)
         End If
 
@@ -1013,6 +1015,7 @@ Module mod_DirectX
     'renders the scene
     '***************************************************
     Public Sub Render(ByVal PicBox As System.Windows.Forms.PictureBox)
+        Dim InScene As Boolean = False
         Try
 
             If (Device Is Nothing) Then
@@ -1024,6 +1027,7 @@ Module mod_DirectX
             Device.Clear(ClearFlags.Target Or ClearFlags.ZBuffer, Drawing.Color.FromArgb(CC.AllData.BackColor), 1.0F, 0)
 
             Device.BeginScene()
+            InScene = True
 
 
             'lighting
@@ -1076,10 +1080,13 @@ Module mod_DirectX
             Call DrawAxis()
 
             Device.EndScene()
+            InScene = False
 
             Device.Present()
 
         Catch ex As Exception
+            ' A scene left open would make every later BeginScene fail.
+            If InScene Then Device.EndScene()
         End Try
 
     End Sub

@@ -13,7 +13,7 @@ Module mod_Graphs
     End Structure
     Public Xvals_A, Yvals_A As Object
     Public Sub PlotData(ByVal aDataGridView As DataGridView, ByVal aChart As AxMicrosoft.Office.Interop.Owc11.AxChartSpace, ByVal X As String, ByVal Y As String, ByVal Z As String)
-        If IsNumeric(X) = False Or (IsNumeric(Y) = False And IsNumeric(Z) = False) Then
+        If IsNumeric(X) = False Or IsNumeric(Y) = False Or IsNumeric(Z) = False Then
             MsgBox("Please add numeric centroid data")
             Exit Sub
         End If
@@ -46,7 +46,7 @@ Module mod_Graphs
             Show_Graph(aChart)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -166,7 +166,7 @@ Module mod_Graphs
 
             End With
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
 

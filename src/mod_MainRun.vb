@@ -135,8 +135,8 @@ Module mod_MainRun
                                         If CC.AllData.IncludeTrans = True Then
                                             ' For s = 100, 1 - 0.0565 * ln 100 is about 0.74.
                                             ' Distances below 1 would give more than 1 and are
-                                            ' capped. Only the value from the last triangle pair
-                                            ' reaches the flux update.
+                                            ' capped. Each triangle pair's factor is scaled by
+                                            ' its own value.
                                             Trans = Math.Min(1 - 0.0565 * Math.Log(s), 1)
 
                                         Else
@@ -155,11 +155,11 @@ Module mod_MainRun
                                             ' This equals arccos(DP), since 2 * Atan(1) is pi/2.
                                             ' DP = 1 or -1 divides by zero, which gives infinity
                                             ' and so an angle of 0 or pi without an error.
-                                            ' Rounding past 1 falls to the Else branch, which
-                                            ' counts as facing away.
+                                            ' Rounding past 1 or -1 falls to the Else branch,
+                                            ' which takes the angle of 0 or pi that DP is nearest.
                                             Ang(0) = Math.Atan(-DP / Math.Sqrt(1 - DP * DP)) + 2 * Math.Atan(1)
                                         Else
-                                            Ang(0) = Math.PI
+                                            Ang(0) = If(DP > 0, 0, Math.PI)
                                         End If
 
                                         'Normal to Reciever
@@ -178,7 +178,7 @@ Module mod_MainRun
                                                 If 1 - DP * DP >= 0 Then
                                                     Ang(1) = Math.Atan(-DP / Math.Sqrt(1 - DP * DP)) + 2 * Math.Atan(1)
                                                 Else
-                                                    Ang(1) = Math.PI
+                                                    Ang(1) = If(DP > 0, 0, Math.PI)
                                                 End If
 
                                                 'If Panel is Facing away turn off..
@@ -208,7 +208,7 @@ Skip:
 
                                         ' Sums the factors of the four triangle pairs for this
                                         ' receiver sub-panel.
-                                        Q_Sum += (VF)
+                                        Q_Sum += (VF * Trans)
 
 
                                     Next R_tri
@@ -217,7 +217,7 @@ Skip:
                                 ' The receiver's own emission is subtracted, so a receiver hotter
                                 ' than the emitter loses Q. Dividing by 4 averages the four pairs.
                                 If Not ReceiverSubPanels.IgnoreMe Then _
-                                    ReceiverSubPanels.Q += Trans * (SB * EmitterSubPanels.E * (EmitterSubPanels.Temp ^ 4 - ReceiverSubPanels.Temp ^ 4) * ((ReceiverSubPanels.Area(0) + ReceiverSubPanels.Area(1))) * Q_Sum / 4)
+                                    ReceiverSubPanels.Q += (SB * EmitterSubPanels.E * (EmitterSubPanels.Temp ^ 4 - ReceiverSubPanels.Temp ^ 4) * ((ReceiverSubPanels.Area(0) + ReceiverSubPanels.Area(1))) * Q_Sum / 4)
 
                                 ' Needed because Q_Sum is declared once for the whole run.
                                 Q_Sum = 0
@@ -383,8 +383,8 @@ Skip:
     End Function
 
     ''' <summary>
-    ''' Returns the point midway along the median from p2 to the midpoint of p1 and p3. p1 (0,0), p2
-    ''' (0,2) and p3 (2,0) give (0.5, 1).
+    ''' Returns the centroid, a third of the way along the median from the midpoint of p1 and p3 to
+    ''' p2. p1 (0,0), p2 (0,3) and p3 (3,0) give (1, 1).
     ''' </summary>
     Public Function TriCentre(ByVal p1_x As Single, ByVal p1_y As Single, ByVal p1_z As Single, ByVal p2_x As Single, ByVal p2_y As Single, ByVal p2_z As Single, ByVal p3_x As Single, ByVal p3_y As Single, ByVal p3_z As Single) As cls_PanelModel.subPanel.TriCentreType
 
@@ -394,9 +394,9 @@ Skip:
         p4(2) = p1_z + 0.5 * (p3_z - p1_z)
 
         Dim p5 As cls_PanelModel.subPanel.TriCentreType
-        p5.X = p4(0) + 0.5 * (p2_x - p4(0))
-        p5.Y = p4(1) + 0.5 * (p2_y - p4(1))
-        p5.Z = p4(2) + 0.5 * (p2_z - p4(2))
+        p5.X = p4(0) + (p2_x - p4(0)) / 3
+        p5.Y = p4(1) + (p2_y - p4(1)) / 3
+        p5.Z = p4(2) + (p2_z - p4(2)) / 3
 
         Return p5
 
@@ -409,8 +409,8 @@ Skip:
 
 
         ' Rounded to one decimal place.
-        Tot_memory = Int(My.Computer.Info.TotalPhysicalMemory / 1044032 * 10 + 0.5) / 10
-        Av_Memory = Int(My.Computer.Info.AvailablePhysicalMemory / 1044032 * 10 + 0.5) / 10
+        Tot_memory = Int(My.Computer.Info.TotalPhysicalMemory / 1048576 * 10 + 0.5) / 10
+        Av_Memory = Int(My.Computer.Info.AvailablePhysicalMemory / 1048576 * 10 + 0.5) / 10
         ' Share of memory still available, truncated to a whole percent.
         PerCent = Int((Av_Memory / Tot_memory) * 100)
 

@@ -25,6 +25,7 @@ Namespace My
                 'Create variable for screen resolution
                 formGraphics = frm_MELNENIX.CreateGraphics()
                 Resolution = CInt(formGraphics.DpiX)
+                formGraphics.Dispose()
                 'Make sure screen is refreshed
                 frm_MELNENIX.Refresh()
                 frm_MELNENIX.cmdRender.PerformClick()

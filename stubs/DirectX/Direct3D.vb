@@ -302,6 +302,9 @@ Namespace Microsoft.DirectX.Direct3D
             Return New Mesh
         End Function
 
+        Public Sub Dispose()
+        End Sub
+
         Public Sub DrawSubset(ByVal attributeID As Integer)
         End Sub
     End Class
