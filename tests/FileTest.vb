@@ -32,6 +32,25 @@ Public Class FileTest
         Assert.Equal({"1", "2", "3"}, {f.txt_X.Text, f.txt_Y.Text, f.txt_z.Text})
         Assert.Equal(7, CC.AllData.Separator)
         CC.AllData.Separator = 20
+
+        ' Cancelling the open dialog keeps the unsaved changes unsaved.
+        f.txtInput.Text = "changed"
+        Answer(Sub() f.mnuOpen.PerformClick(), DialogResult.No, Sub(d) d.Close())
+        Answer(Sub() f.mnuNew.PerformClick(), DialogResult.Cancel)
+        Assert.Equal({"The current file has not been saved, would you like to save this file?"}, Messages)
+
+        ' A file that holds anything but a case is refused, and the open case stays the current file.
+        Dim other As String = path & "other.melnenix"
+        Using s As New IO.FileStream(other, IO.FileMode.Create)
+            Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(s, New List(Of String) From {"text"})
+        End Using
+        Dim otherBytes As Byte() = IO.File.ReadAllBytes(other)
+        Answer(Sub() f.mnuOpen.PerformClick(), DialogResult.No, Sub(d) Choose(d, other))
+        Assert.Equal(2, Messages.Count)
+        Assert.StartsWith("An error occured trying to load this file.", Messages(1))
+        f.mnuSave.PerformClick()
+        Assert.Equal(otherBytes, IO.File.ReadAllBytes(other))
+        IO.File.Delete(other)
         IO.File.Delete(path & ".melnenix")
     End Sub
 End Class

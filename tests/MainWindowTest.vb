@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports System.Runtime.Serialization.Formatters.Binary
 
 Public Class MainWindowTest
@@ -49,6 +50,10 @@ Public Class MainWindowTest
         Clipboard.SetText("<Type=Receiver>")
         f.Button2.PerformClick()
         Assert.Equal("<Type=Receiver>", f.txtInput.Text)
+        ' Ctrl+X is left to the text box; no menu item takes it.
+        Dim cmdKey As MethodInfo = GetType(Form).GetMethod("ProcessCmdKey", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Answer(Sub() Assert.False(cmdKey.Invoke(f, {New Message, Keys.Control Or Keys.X})), DialogResult.Cancel)
+        Assert.Empty(Messages)
     End Sub
 
     <Fact>

@@ -25,5 +25,8 @@ Public Class PlotTest
         f.txt_X.Text = "X ="
         Answer(Sub() f.cmd_Plot.PerformClick())
         Assert.Equal({"Please add numeric centroid data"}, Messages)
+        f.txt_X.Text = 0 : f.txt_Y.Text = "Y ="
+        Answer(Sub() f.cmd_Plot.PerformClick())
+        Assert.Equal({"Please add numeric centroid data"}, Messages)
     End Sub
 End Class

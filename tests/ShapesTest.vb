@@ -88,6 +88,16 @@ Public Class ShapesTest
                       s.txtE.Text = 1.5
                   End Sub)
         Assert.Equal({"Emissivity can not be greater than 1"}, Messages)
+        Insert(3, Sub(s)
+                      s.cmdRestore.PerformClick()
+                      s.txtCW_E.Text = 2
+                  End Sub)
+        Assert.Equal({"Emissivity can not be greater than 1"}, Messages)
+        Insert(3, Sub(s)
+                      s.cmdRestore.PerformClick()
+                      s.txtCW_D.Text = 0
+                  End Sub)
+        Assert.Equal({"At least one divider is required"}, Messages)
         Assert.Equal("", frm_MELNENIX.txtInput.Text)
     End Sub
 
@@ -104,11 +114,15 @@ Public Class ShapesTest
                       s.AddPointBefore(Nothing, Nothing)
                       s.NodeIndex = 1
                       s.DeletePoint(Nothing, Nothing)
-                      s.dataPoints.CurrentCell = s.dataPoints.Rows(1).Cells(0)
+                      s.dataPoints.CurrentCell = s.dataPoints.Rows(0).Cells(0)
                       s.cmd_add.PerformClick()
+                      ' With a blank row above it, the first node is still the one dragged and deleted.
+                      s.NodeIndex = 1
+                      ViewTest.Raise(s.Controls.Find("aPic", True).Single, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 0, 0, 0))
+                      s.DeletePoint(Nothing, Nothing)
                       points = t.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & ":" & r(1).ToString).ToArray
                       s.cmdCancel.PerformClick()
                   End Sub)
-        Assert.Equal({"2:1", ":", "4:2"}, points)
+        Assert.Equal({":", "4:2"}, points)
     End Sub
 End Class

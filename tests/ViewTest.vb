@@ -4,7 +4,7 @@ Imports Microsoft.DirectX.Direct3D
 Public Class ViewTest
     Const Emitter As String = "<Type=Emitter,Geometry=0:0:0*0:1:0*1:1:0*1:0:0,Temp=1000,Divider=1>"
 
-    Private Shared Sub Raise(ByVal target As Control, ByVal handler As String, ByVal e As EventArgs)
+    Friend Shared Sub Raise(ByVal target As Control, ByVal handler As String, ByVal e As EventArgs)
         target.GetType.GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
     End Sub
 
@@ -25,6 +25,11 @@ Public Class ViewTest
         Raise(f.DirectXPicBox, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 10, 10, 0))
         Raise(f.DirectXPicBox, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 50, 10, 0))
         Assert.NotEqual(spin, SpinX)
+        ' Keys pressed on the window turn it too; a letter is no error.
+        spin = SpinX
+        Raise(f, "OnKeyDown", New KeyEventArgs(Keys.Left))
+        Raise(f, "OnKeyPress", New KeyPressEventArgs("b"c))
+        Assert.Equal(spin + SpinRad, SpinX)
     End Sub
 
     <Fact>
@@ -38,6 +43,17 @@ Public Class ViewTest
         Dim black As Integer = Color.Black.ToArgb
         Assert.Equal(18, v.Length)
         Assert.Equal(Enumerable.Range(6, 6), Enumerable.Range(0, 18).Where(Function(i) v(i).Color = black))
+
+        ' Each sub-panel's sixth vertex copies its third and is painted with it in every band.
+        RunTest.RunCase(Emitter, "<Type=Receiver,Geometry=0:0:1*3:0:1*3:3:1*0:3:1,Divider=3,Name=Wall>")
+        v = vertexRadBuffer.Lock(0, 0)
+        For value As Integer = f.VerticalScrollBar.Minimum To f.VerticalScrollBar.Maximum
+            f.VerticalScrollBar.Value = value
+            Raise(f.VerticalScrollBar, "OnScroll", EventArgs.Empty)
+            For k As Integer = 0 To 8
+                Assert.Equal(v(6 * k + 2).Color, v(6 * k + 5).Color)
+            Next
+        Next
 
         Clipboard.Clear()
         f.cmdCopy.PerformClick()
