@@ -79,7 +79,9 @@ Public Class frm_melnenixMain
                 If FileChange = True Then
                     Select Case MsgBox("The current file has not been saved, would you like to save this file?", MsgBoxStyle.YesNoCancel)
                         Case MsgBoxResult.Yes
+                            SaveCancelled = False
                             mnuSave_Click(sender, e)
+                            If SaveCancelled = True Then Exit Sub
                         Case MsgBoxResult.Cancel
                             Exit Sub
                     End Select
@@ -192,7 +194,9 @@ FinishOpen:
         If FileChange = True Then
             Select Case MsgBox("The current file has not been saved, would you like to save this file?", MsgBoxStyle.YesNoCancel)
                 Case MsgBoxResult.Yes
+                    SaveCancelled = False
                     mnuSave_Click(sender, e)
+                    If SaveCancelled = True Then Exit Sub
                 Case MsgBoxResult.Cancel
                     Exit Sub
             End Select

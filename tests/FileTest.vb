@@ -10,6 +10,11 @@ Public Class FileTest
     Public Sub SaveAsThenOpenBringsBackInputResultsCentroidAndSettings()
         Dim f As frm_melnenixMain = Main()
         Dim path As String = IO.Path.Combine(IO.Path.GetTempPath, "case" & Guid.NewGuid.ToString("N"))
+        ' Cancelling the Save As that New asks for keeps the case.
+        Answer(Sub() f.mnuNew.PerformClick(), DialogResult.No)
+        f.txtInput.Text = "unsaved"
+        Answer(Sub() f.mnuNew.PerformClick(), DialogResult.Yes, Sub(d) d.Close())
+        Assert.Equal("unsaved", f.txtInput.Text)
         f.txtInput.Text = "<Type=Emitter,Geometry=0:0:0*0:1:0*1:1:0*1:0:0>"
         f.txtResults.Text = "Av. incident rad. on receiver A = 1.000kW/m2"
         f.txt_X.Text = "1" : f.txt_Y.Text = "2" : f.txt_z.Text = "3"
