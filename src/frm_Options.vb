@@ -175,7 +175,7 @@ Public Class frm_Options
         End If
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbExcelLocation.SelectedIndexChanged
+    Private Sub cmbExcelLocation_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbExcelLocation.SelectedIndexChanged
         Dim Combo As ComboBox = CType(sender, ComboBox)
         If Combo.SelectedItem = "(Browse)" Then
             Dim dlg As New OpenFileDialog()

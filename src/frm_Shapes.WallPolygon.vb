@@ -382,7 +382,7 @@ Partial Public Class frm_Shapes
         Return aNode - 1
     End Function
 
-    Private Sub tabShape_TabIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabShape.SelectedIndexChanged
+    Private Sub tabShape_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabShape.SelectedIndexChanged
 
 
         Dim ParentTab As TabControl = DirectCast(sender, TabControl)

@@ -1,14 +1,14 @@
 Public Class frm_Splash
     Private T As New Timer
 
-    Private Sub SplashScreen1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub frm_Splash_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter skips the wait and opens the main form at once.
         If e.KeyChar = Chr(Keys.Enter) Then
             TimerClick(sender, e)
         End If
     End Sub
 
-    Private Sub SplashScreen1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frm_Splash_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set up the dialog text at runtime according to the application's assembly information.  
 
         'Application title

@@ -314,7 +314,7 @@ FinishOpen:
         End
     End Sub
 
-    Private Sub MELNENIX_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub MELNENIX_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         Select Case e.KeyCode
             Case Keys.Left
@@ -636,7 +636,7 @@ FinishOpen:
         Me.Focus()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopy.Click
+    Private Sub cmdCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopy.Click
 
         Try
             Dim r As New Random
@@ -713,7 +713,7 @@ FinishOpen:
 
     End Sub
 
-    Private Sub MenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles About.Click
+    Private Sub About_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles About.Click
 
         Dim aboutbox As New frm_About
         aboutbox.ShowDialog()
@@ -755,7 +755,7 @@ FinishOpen:
 
     End Sub
 
-    Private Sub MenuItem3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
 
         Try
 
