@@ -675,7 +675,7 @@ FinishOpen:
             Dim dblTemp As Single
             dblTemp = s
             Dim dbl_Flux As Single
-            dbl_Flux = (5.67E-11F * ((dblTemp ^ 4) - (CC.AllData.Temp ^ 4)))
+            dbl_Flux = (SB * ((dblTemp ^ 4) - (CC.AllData.Temp ^ 4)))
             If dbl_Flux > 0 Then
                 txtRad.Text = Format(dbl_Flux, "00000.00 kW/m2")
             Else
@@ -703,7 +703,7 @@ FinishOpen:
             Dim dblFlux As Single
             dblFlux = s
             Dim dbl_Temp As Single
-            dbl_Temp = ((dblFlux + 5.67E-11F * (CC.AllData.Temp ^ 4)) / 5.67E-11F) ^ 0.25
+            dbl_Temp = ((dblFlux + SB * (CC.AllData.Temp ^ 4)) / SB) ^ 0.25
 
             txtTemp.Text = Format(dbl_Temp, "00000.00 K")
 
