@@ -50,7 +50,6 @@ Partial Public Class frm_Shapes
                 '	Currently we shall use Rectangular shape to calculate
                 Dim alfa As Single
                 Dim i As Integer
-                Dim trans As Single
 
                 ' This is the angle between ring points. For example, Nu_P = 8 gives 45°. If Nu_P
                 ' is 0 the loop does not run and no Fire entries are written.
@@ -84,7 +83,6 @@ Partial Public Class frm_Shapes
                 '	Currently we shall use Rectangular shape to calculate
                 Dim alfa As Single
                 Dim i As Integer
-                Dim trans As Single
                 Dim t As Single
                 Dim l As Single
 
@@ -198,7 +196,6 @@ Partial Public Class frm_Shapes
             Case SurfaceType.Data
                 If LoadDataFile() Then
                     Me.Cursor = Cursors.WaitCursor
-                    Dim i As Integer
                     Dim a(0 To 4, 0 To 3) As Single
                     Dim Sit As String = ""        'Line read from file
                     Dim Pos() As String

@@ -1,7 +1,5 @@
 Imports MELNENIX.Save_2
-Imports MELNENIX.Save_1
 Imports MELNENIX.ComplexWall
-Imports MELNENIX.ComplexWall.ComplexWallPoints
 
 Partial Public Class frm_Shapes
     Inherits System.Windows.Forms.Form

@@ -866,7 +866,7 @@ Module mod_DirectX
         ' Returns minus the centre of the panel box; for example, X from 2 to 10 gives -6. It also
         ' sets CameraDist as a side effect. With no vertices it returns the zero vector and leaves
         ' CameraDist unchanged.
-        Dim TransMaxX, TransMaxY, TransMaxZ As Single
+        Dim TransMaxX, TransMaxZ As Single
         Dim i As Int32
         Dim TranZLoc As Vector3
 

@@ -3,7 +3,6 @@ Imports System.Windows.Forms
 Imports Microsoft.DirectX
 Imports Microsoft.DirectX.Direct3D
 Imports Microsoft.Office.Interop.Owc11
-Imports MSDATASRC
 Imports System.Linq
 Module mod_Graphs
     Dim TableData As New List(Of PlotResults)
@@ -71,7 +70,7 @@ Module mod_Graphs
         ' first.
         Dist.Sort(AddressOf SortByDistance)
         '======================================================================
-        Dim Average, SumQ As Single
+        Dim SumQ As Single
         Dim SubPanelCount As Integer
         Dim Delta As Single = 0.5
         Dim Distance As Single
