@@ -10,20 +10,20 @@ Partial Public Class frm_Shapes
         ''' The bound 4 gives five elements, indices 0 to 4.
         ''' </summary>
         Public X(4), Y(4), Z(4) As Single
-        Public T As Single  'time (0 means at the beginning of simulation)
-        Public E As Single  'end time (-1 means till the end of simulations)
-        Public Trans As Single   ' transparency
+        Public T As Single  'temperature
+        Public E As Single  'emissivity
+        Public Trans As Single   ' transmissivity
         Public Name As String ' Name
-        Public D As Integer   'Direction 0 - normal,  1 - reverse,   2 - between two normals
-        Public r As Boolean  ' recording
-        Public FaceEmitter As Boolean  'Face Emitter  - used for plume only
-        Public IsSolid As Boolean 'Solid or not - used for fire only
+        Public D As Integer   'divider
+        Public r As Boolean  ' reverse
+        Public FaceEmitter As Boolean  'Face Emitter  - used for wall only
+        Public IsSolid As Boolean 'Solid or not - used for wall only
         Public L As Single  'length - used  for plume only
-        Public dia_1 As Single  'diameter - -used for plume only
+        Public dia_1 As Single  'diameter - -used for fire only
         Public dia_2 As Single  'diameter - -used for plume only
         Public A_1 As Single  'area - used for fire only
         Public A_2 As Single  'area -  used for fire only
-        Public Nu_P As Integer  'Number of Particle - used for plume
+        Public Nu_P As Integer  'Number of panels - used for fire and plume
         Public ComplexWall As New ComplexWall    ' used for complex wall only
     End Class
     Public Enum SurfaceType
