@@ -197,19 +197,19 @@ Partial Public Class frm_Shapes
                 If LoadDataFile() Then
                     Me.Cursor = Cursors.WaitCursor
                     Dim a(0 To 4, 0 To 3) As Single
-                    Dim Sit As String = ""        'Line read from file
+                    Dim aLine As String = ""        'Line read from file
                     Dim Pos() As String
                     ' If the file is missing, nothing is written to the input box.
                     If File.Exists(txtFilePath) Then
-                        Dim leggo As New StreamReader(txtFilePath)
-                        While Sit IsNot Nothing
-                            Sit = leggo.ReadLine 'read line
-                            If Sit IsNot Nothing Then
+                        Dim aReader As New StreamReader(txtFilePath)
+                        While aLine IsNot Nothing
+                            aLine = aReader.ReadLine 'read line
+                            If aLine IsNot Nothing Then
                                 ' Each line must hold exactly twelve numbers separated by single
                                 ' spaces: four corners as x y z. Fewer fields, or doubled spaces,
                                 ' make the indexing or CSng throw. Row 0 and column 0 of a are not
                                 ' used.
-                                Pos = Split(Sit, " ")
+                                Pos = Split(aLine, " ")
                                 a(1, 1) = CSng(Pos(0))
                                 a(1, 2) = CSng(Pos(1))
                                 a(1, 3) = CSng(Pos(2))
@@ -239,7 +239,7 @@ Partial Public Class frm_Shapes
                                 txt = txt & ">" & vbCrLf
                             End If
                         End While
-                        leggo.Close()
+                        aReader.Close()
                         Me.Cursor = Cursors.Default
                     Else
                         Me.Cursor = Cursors.Default

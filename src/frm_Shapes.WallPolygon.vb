@@ -223,13 +223,13 @@ Partial Public Class frm_Shapes
                 SettingScale = 2
             Case 2
                 Pt(1) = Control.MousePosition
-                Dim PicelDist As Single = CType(Math.Pow((Pt(1).X - Pt(0).X) ^ 2 + (Pt(1).Y - Pt(0).Y) ^ 2, 0.5), Single)
+                Dim PixelDist As Single = CType(Math.Pow((Pt(1).X - Pt(0).X) ^ 2 + (Pt(1).Y - Pt(0).Y) ^ 2, 0.5), Single)
                 Dim InputDist As String
                 InputDist = InputBox("Enter the distance between the two points (m)", "Scale calculator", "", -1, -1)
                 If IsNumeric(InputDist) AndAlso CType(InputDist, Double) <> 0 Then
                     ' The click points are screen pixels, so dividing by zoom gives image pixels.
                     ' Example: 300 px at zoom 2 over 5 m gives 30 pix/m.
-                    PixelsPerm = CType(PicelDist / (CType(InputDist, Double) * aZoomPicBox.zoom), Single)
+                    PixelsPerm = CType(PixelDist / (CType(InputDist, Double) * aZoomPicBox.zoom), Single)
                 Else
                     ' Any non-numeric or zero entry falls back to 100 pix/m.
                     PixelsPerm = 100
