@@ -110,7 +110,7 @@ Public Class frm_melnenixMain
                 Dim CCNew As Object
 
                 Try ' deserialize
-                    CCNew = (bf.Deserialize(fls))
+                    CCNew = bf.Deserialize(fls)
                     Select Case CCNew.GetType.Name
                         Case "Save_2"
                             ResetVaribles()
@@ -565,13 +565,7 @@ FinishOpen:
     Private Sub txtInput_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtInput.KeyDown
         Try
             If e.Modifiers = Keys.Control And e.KeyCode = Keys.V Then
-                Dim ltb As RichTextBox
-                Dim dt As IDataObject
-                Dim str As String
-                ltb = sender
-                dt = Clipboard.GetDataObject
-                str = dt.GetData(DataFormats.Text, True).ToString
-                ltb.SelectedText = str
+                txtInput.SelectedText = Clipboard.GetDataObject.GetData(DataFormats.Text, True).ToString
                 e.Handled = True
             End If
         Catch ex As Exception
@@ -742,13 +736,7 @@ FinishOpen:
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Try
-            Dim ltb As RichTextBox
-            Dim dt As IDataObject
-            Dim str As String
-            ltb = txtInput
-            dt = Clipboard.GetDataObject
-            str = dt.GetData(DataFormats.Text, True).ToString
-            ltb.SelectedText = str
+            txtInput.SelectedText = Clipboard.GetDataObject.GetData(DataFormats.Text, True).ToString
         Catch ex As Exception
 
         End Try

@@ -103,7 +103,7 @@ Module mod_Graphs
                 If CC.AllData.PlotPeakFlux Then
                     TempData.Q = Peak
                 Else
-                    TempData.Q = CSng(SumQ / SubPanelCount)
+                    TempData.Q = SumQ / SubPanelCount
                 End If
                 TableData.Add(TempData)
             End If
@@ -133,7 +133,7 @@ Module mod_Graphs
         Next
         ' The sub-panel distance is the mean of its two C_tri distances. For example, 3.0 and 4.0
         ' give 3.5.
-        Return CSng((DistArray(0) + DistArray(1)) / 2)
+        Return (DistArray(0) + DistArray(1)) / 2
 
     End Function
     Public Sub Load_Graph(ByVal aChart As AxMicrosoft.Office.Interop.Owc11.AxChartSpace)
@@ -174,7 +174,7 @@ Module mod_Graphs
         Dim varConstants = aChart.Constants
 
         ' A hidden chart gets no data, so the arrays stay unfilled.
-        If CType(aChart, Control).Visible = False Then Exit Sub
+        If aChart.Visible = False Then Exit Sub
 
         Try
             With aChart
