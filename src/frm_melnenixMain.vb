@@ -603,16 +603,16 @@ FinishOpen:
 
     Private Sub VerticalScrollBar_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles VerticalScrollBar.Scroll
         Try
-            Dim MinVal As Single
             Dim MaxVal As Single
+            Dim MinVal As Single
             Dim MaxVal_Int As Integer = VerticalScrollBar.Maximum - VerticalScrollBar.Value + 1
 
             Q_Div = CC.AllData.Separator
 
-            MinVal = Q_Min + MaxVal_Int / VerticalScrollBar.Maximum * (Q_Max - Q_Min) + ((Q_Max - Q_Min) / Q_Div) / 2
-            MaxVal = Q_Min + MaxVal_Int / VerticalScrollBar.Maximum * (Q_Max - Q_Min) - ((Q_Max - Q_Min) / Q_Div) / 2
+            MaxVal = Q_Min + MaxVal_Int / VerticalScrollBar.Maximum * (Q_Max - Q_Min) + ((Q_Max - Q_Min) / Q_Div) / 2
+            MinVal = Q_Min + MaxVal_Int / VerticalScrollBar.Maximum * (Q_Max - Q_Min) - ((Q_Max - Q_Min) / Q_Div) / 2
 
-            LoadVerts(MinVal, MaxVal)
+            LoadVerts(MaxVal, MinVal)
 
             Render(DirectXPicBox)
 

@@ -45,16 +45,16 @@ Module mod_DirectX
     ''' <summary>
     ''' The min, Mid and max along one axis. Where Mid is set, it holds minus the centre.
     ''' </summary>
-    Private Structure MinMinMax
+    Private Structure MinMidMax
         Public min As Single
         Public Mid As Single
         Public max As Single
     End Structure
 
     Private Structure Point
-        Public X As MinMinMax
-        Public Y As MinMinMax
-        Public Z As MinMinMax
+        Public X As MinMidMax
+        Public Y As MinMidMax
+        Public Z As MinMidMax
     End Structure
 
     ''' <summary>
@@ -94,11 +94,10 @@ Module mod_DirectX
 
             Dim AdapterNum As Int32 = 0
             Dim DevType As DeviceType = DeviceType.Hardware
-            Dim picBoxHandle As System.Windows.Forms.PictureBox = PicBox
             Dim DevCreateFlags As CreateFlags = CreateFlags.SoftwareVertexProcessing
             Dim PresentParamsArray() As PresentParameters = {presentParams}
             Device = New Device(AdapterNum, DevType, _
-                    picBoxHandle, DevCreateFlags, _
+                    PicBox, DevCreateFlags, _
                     PresentParamsArray)
 
             ' The font is bound to this device, so it is made again with each new device.
