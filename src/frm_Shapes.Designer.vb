@@ -1196,11 +1196,11 @@ Partial Class frm_Shapes
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(118, 247)
         Me.PictureBox2.TabIndex = 76
-        Me.InitializeComponentPart2()
-        Me.InitializeComponentPart3()
-        Me.InitializeComponentPart4()
-        Me.InitializeComponentPart5()
-        Me.InitializeComponentPart6()
+        Me.InitializeFirePlumeWallDataLayout()
+        Me.InitializeFloorLayout()
+        Me.InitializeStairRampLiftLayout()
+        Me.InitializeExitHrrVentLayout()
+        Me.InitializeVentFormLayout()
     End Sub
 
 End Class

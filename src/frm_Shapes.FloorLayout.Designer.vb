@@ -2,7 +2,7 @@ Partial Public Class frm_Shapes
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeFloorLayout()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_Shapes))
         Me.TextBox38.TabIndex = 48
         Me.TextBox39.Location = New System.Drawing.Point(99, 38)
